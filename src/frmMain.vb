@@ -216,8 +216,8 @@ nextline:
             ' SID counts as a duplicate.
             q = InStr(txtOutput.Text, LastSID)
 
-            'If q is greater than 1 then sid already in output.
-            If q > 1 Then
+            'If q is greater than 0 then sid already in output.
+            If q > 0 Then
                 DupCount = DupCount + 1
             Else
                 'New SID. Add to list and update counters.
