@@ -1,6 +1,3 @@
-Imports System.IO
-Imports CCcam_SID_Assigner
-
 Public Class MainFormTests
 
     Const BouquetsTv = "#NAME User - bouquets (TV)

@@ -1,5 +1,3 @@
-Imports CCcam_SID_Assigner
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests
