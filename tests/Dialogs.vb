@@ -20,7 +20,7 @@ Friend Module Dialogs
         End Try
     End Sub
 
-    ''' <summary>Closes each dialog the job opens with result; returns their captions and messages.</summary>
+    ''' <summary>Closes each dialog the job opens with result; returns their captions and messages (Mono's MessageBoxForm keeps its message in msgbox_text).</summary>
     Function Answering(job As Action, Optional result As DialogResult = DialogResult.OK) As List(Of String)
         Dim seen As New List(Of String)
         Answering(job, Sub(dialog)
