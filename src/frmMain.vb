@@ -121,6 +121,12 @@ Public Class frmMain
                         comBouquets.Items.Add((Mid(line, q + 6)))
                         BCount = BCount + 1
 
+                    Else
+
+                        'No #NAME, so list the file name to keep both lists in step
+                        comBouquets.Items.Add(bouquet)
+                        BCount = BCount + 1
+
                     End If
 
                 End If
@@ -159,7 +165,7 @@ nextline:
         Dim DupCount As Integer = 0
         Dim LastSID As String = Nothing
         Dim Bouquet As String
-        ' Filled from txtAutoAssign by implicit conversion, so a non-numeric entry there throws.
+        ' Filled from txtAutoAssign by Val, so an empty or non-numeric entry there gives 0.
         Dim AA As Integer
         Dim SAssign As String
         Dim Len As Integer
@@ -212,9 +218,10 @@ nextline:
 
             'We need to check if SID is already in output list.
             LastSID = SID
-            ' This is a plain text search. With output "0A1B,0C2D," and SID "0C2D", q is 6, so the
-            ' SID counts as a duplicate.
-            q = InStr(txtOutput.Text, LastSID)
+            ' The output holds each SID upper-cased with a comma after it, so the whole SID is searched
+            ' between commas. With output "0A1B,0C2D," and SID "0c2d", q is 6, so the SID counts as a
+            ' duplicate; SID "A1B" is not found.
+            q = InStr("," & txtOutput.Text, "," & LastSID.ToUpper & ",")
 
             'If q is greater than 0 then sid already in output.
             If q > 0 Then
@@ -238,7 +245,7 @@ nextSID:
         F.Close()
 
         'set auto assign start point
-        AA = txtAutoAssign.Text
+        AA = Val(txtAutoAssign.Text)
 
         'add SmartCard text to cfg file
         If comCardReader.SelectedIndex = 0 Then
@@ -299,8 +306,8 @@ nextSID:
     End Sub
 
     Private Sub comBouquets_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comBouquets.SelectedIndexChanged
-        ' Both lists must hold matching items at the same index. That holds only when every
-        ' bouquet file has #NAME on its first line.
+        ' Both lists hold matching items at the same index. A bouquet file with no #NAME on its
+        ' first line is listed by its file name.
         comFileName.SelectedIndex = comBouquets.SelectedIndex
         txtBouquet.Text = comFileName.Text
 

@@ -1,17 +1,19 @@
 Public Class MainFormTests
 
     Const BouquetsTv = "#NAME User - bouquets (TV)
-#SERVICE 1:7:1:0:0:0:0:0:0:0:FROM BOUQUET ""userbouquet.sport.tv"" ORDER BY bouquet
 #SERVICE 1:7:1:0:0:0:0:0:0:0:FROM BOUQUET ""userbouquet.movies.tv"" ORDER BY bouquet
+#SERVICE 1:7:1:0:0:0:0:0:0:0:FROM BOUQUET ""userbouquet.sport.tv"" ORDER BY bouquet
 "
-    ' SIDs 2A3, 1B4, 2A3, c8f (a 1:0:86: service), 1B4: three new, two repeats, the first SID among them.
+    ' SIDs 2A3, 1B4, 2A3, c8f (a 1:0:86: service), c8f, B4: four new, B4 a part of 1B4, and two repeats,
+    ' the first SID and a lowercase one.
     Const Sport = "#NAME Sport
 #SERVICE 1:0:1:2A3:7D0:2:11A0000:0:0:0:
 #DESCRIPTION Sport One
 #SERVICE 1:0:1:1B4:7D0:2:11A0000:0:0:0:
 #SERVICE 1:0:1:2A3:7D0:2:11A0000:0:0:0:
 #SERVICE 1:0:86:c8f:7D0:2:11A0000:0:0:0:
-#SERVICE 1:0:1:1B4:7D0:2:11A0000:0:0:0:
+#SERVICE 1:0:1:c8f:7D0:2:11A0000:0:0:0:
+#SERVICE 1:0:1:B4:7D0:2:11A0000:0:0:0:
 "
 
     Private Shared Function NewFolder(ParamArray namesAndTexts() As String) As String
@@ -24,7 +26,7 @@ Public Class MainFormTests
     End Function
 
     Private Shared Function BouquetsFolder() As String
-        Return NewFolder("bouquets.tv", BouquetsTv, "userbouquet.sport.tv", Sport, "userbouquet.movies.tv", "#NAME Movies")
+        Return NewFolder("bouquets.tv", BouquetsTv, "userbouquet.sport.tv", Sport, "userbouquet.movies.tv", "#SERVICE 1:0:1:3C5:7D0:2:11A0000:0:0:0:")
     End Function
 
     Private Shared Function NewForm(Optional cardReader As Integer = 1) As frmMain
@@ -41,7 +43,7 @@ Public Class MainFormTests
 
     Private Shared Function PickSport(form As frmMain) As List(Of String)
         SelectFolder(form, BouquetsFolder())
-        Return Answering(Sub() form.comBouquets.SelectedIndex = 0)
+        Return Answering(Sub() form.comBouquets.SelectedIndex = 1)
     End Function
 
     <Fact>
@@ -58,8 +60,9 @@ Public Class MainFormTests
             Dim folder = BouquetsFolder()
             Assert.Single(SelectFolder(form, folder))
             Assert.Equal(folder, form.txtFolder.Text)
-            Assert.Equal({"Sport", "Movies"}, form.comBouquets.Items.Cast(Of String))
-            Assert.Equal({"userbouquet.sport.tv", "userbouquet.movies.tv"}, form.comFileName.Items.Cast(Of String))
+            ' A bouquet file with no #NAME line is listed by its file name.
+            Assert.Equal({"userbouquet.movies.tv", "Sport"}, form.comBouquets.Items.Cast(Of String))
+            Assert.Equal({"userbouquet.movies.tv", "userbouquet.sport.tv"}, form.comFileName.Items.Cast(Of String))
             Assert.True(form.comBouquets.Enabled)
             Assert.Equal("Status:- 2 bouquets added to list", form.lblStatus.Text)
         End Using
@@ -88,11 +91,12 @@ Public Class MainFormTests
     <Fact>
     Public Sub PickingABouquetBuildsTheAssignLineWithEachSIDOnce()
         Using form = NewForm()
+            form.txtAutoAssign.Text = ""
             Dim dialogs = PickSport(form)
 
-            Assert.Equal("SMARTCARD SID ASSIGN : /dev/sci1 0 { 2A3,1B4,C8F }", form.txtOutput.Text)
-            Assert.Equal({"SID Assignment Complete: 5 SIDs Processed." & vbCrLf & vbCrLf & "2 Duplicate SIDs removed"}, dialogs)
-            Assert.Equal("3", form.txtSIDs.Text)
+            Assert.Equal("SMARTCARD SID ASSIGN : /dev/sci1 0 { 2A3,1B4,C8F,B4 }", form.txtOutput.Text)
+            Assert.Equal({"SID Assignment Complete: 6 SIDs Processed." & vbCrLf & vbCrLf & "2 Duplicate SIDs removed"}, dialogs)
+            Assert.Equal("4", form.txtSIDs.Text)
             Assert.True(form.butClipboard.Enabled)
             Assert.Equal("Finished", form.txtChannel.Text)
             Assert.Equal("Status:- Processing complete", form.lblStatus.Text)
@@ -102,10 +106,11 @@ Public Class MainFormTests
     <Fact>
     Public Sub CopyToClipboardPutsTheLineOnTheClipboard()
         Using form = NewForm(3)
+            form.txtAutoAssign.Text = "5"
             PickSport(form)
             Dim dialogs = Answering(Sub() form.butClipboard.PerformClick())
 
-            Assert.Equal("SMARTCARD SID ASSIGN : /dev/usb/tts/0 0 { 2A3,1B4,C8F }", Clipboard.GetText())
+            Assert.Equal("SMARTCARD SID ASSIGN : /dev/usb/tts/0 5 { 2A3,1B4,C8F,B4 }", Clipboard.GetText())
             Assert.Equal({"CCcam SID Assigner: Copied To Clipboard." & vbCrLf & vbCrLf & "You can now paste into your CCcam.cfg"}, dialogs)
         End Using
     End Sub
