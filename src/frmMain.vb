@@ -110,6 +110,7 @@ Public Class frmMain
 
                     ' Only the first line of each bouquet file is searched for #NAME.
                     line = F.ReadLine
+                    F.Close()
 
                     'We need to find #NAME !
 
@@ -140,6 +141,8 @@ Public Class frmMain
 nextline:
 
         End While
+
+        file.Close()
 
         comBouquets.Enabled = True
         lblStatus.Text = "Status:- " & BCount & " bouquets added to list"
