@@ -273,7 +273,7 @@ nextSID:
         End If
 
         If comCardReader.SelectedIndex = 4 Then
-            SAssign = "SMARTCARD SID ASSIGN : /dev/tty/USB0 " & AA & " { "
+            SAssign = "SMARTCARD SID ASSIGN : /dev/ttyUSB0 " & AA & " { "
             txtOutput.Text = SAssign & txtOutput.Text
         End If
 

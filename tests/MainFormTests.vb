@@ -105,12 +105,12 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub CopyToClipboardPutsTheLineOnTheClipboard()
-        Using form = NewForm(3)
+        Using form = NewForm(4)
             form.txtAutoAssign.Text = "5"
             PickSport(form)
             Dim dialogs = Answering(Sub() form.butClipboard.PerformClick())
 
-            Assert.Equal("SMARTCARD SID ASSIGN : /dev/usb/tts/0 5 { 2A3,1B4,C8F,B4 }", Clipboard.GetText())
+            Assert.Equal("SMARTCARD SID ASSIGN : /dev/ttyUSB0 5 { 2A3,1B4,C8F,B4 }", Clipboard.GetText())
             Assert.Equal({"CCcam SID Assigner: Copied To Clipboard." & vbCrLf & vbCrLf & "You can now paste into your CCcam.cfg"}, dialogs)
         End Using
     End Sub
