@@ -74,7 +74,7 @@ Public Class frmMain
         Dim line As String
         Dim bouquet As String
         Dim BCount As Integer = 0
-        Dim q, em As String
+        Dim q, em As Integer
 
         Dim file As New System.IO.StreamReader(Folder & "\bouquets.tv")
 
@@ -119,7 +119,7 @@ Public Class frmMain
                     If q > 0 Then
 
                         'We want the Title of the bouquet
-                        comBouquets.Items.Add((Mid(line, q + 6)))
+                        comBouquets.Items.Add(Mid(line, q + 6))
                         BCount = BCount + 1
 
                     Else
