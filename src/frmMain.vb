@@ -161,7 +161,6 @@ nextline:
     Private Sub ProcessBouquet()
 
         Dim SID As String
-        Dim F_SID As String
         Dim Cnt As Integer = 0
         Dim SIDcount As Integer = 0
         Dim q As Integer
@@ -171,7 +170,7 @@ nextline:
         ' Filled from txtAutoAssign by Val, so an empty or non-numeric entry there gives 0.
         Dim AA As Integer
         Dim SAssign As String
-        Dim Len As Integer
+        Dim OutputLength As Integer
 
         'Process Bouquet
         Bouquet = txtBouquet.Text
@@ -278,11 +277,11 @@ nextSID:
         End If
 
         'Remove last , from list.
-        Len = Strings.Len(txtOutput.Text)
+        OutputLength = Len(txtOutput.Text)
 
         ' This drops the trailing comma. If no SID was added, it drops the space after "{"
         ' instead.
-        txtOutput.Text = Mid(txtOutput.Text, 1, Len - 1)
+        txtOutput.Text = Mid(txtOutput.Text, 1, OutputLength - 1)
 
         'Close off output file + cftext
         txtOutput.Text = txtOutput.Text & " }"
