@@ -1,15 +1,12 @@
 using System;
-using System.Collections.Generic;
 using System.ComponentModel;
 using System.Diagnostics;
 using System.IO;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 
 namespace CCcam_SID_Assigner
 {
-    [DesignerGenerated()]
     public sealed partial class SplashScreen : Form
     {
         #region Constructor
@@ -18,8 +15,6 @@ namespace CCcam_SID_Assigner
         public SplashScreen()
         {
             Load += SplashScreen_Load;
-            lock (__ENCList)
-                __ENCList.Add(new WeakReference(this));
             InitializeComponent();
         }
 
@@ -49,12 +44,6 @@ namespace CCcam_SID_Assigner
 
         #endregion Methods
 
-        #region Fields
-
-        private static List<WeakReference> __ENCList = new List<WeakReference>();
-
-        #endregion Fields
-
         #region Components
 
         // NOTE: The following procedure is required by the Visual Basic .NET Windows Form Designer
@@ -80,7 +69,7 @@ namespace CCcam_SID_Assigner
             // 
             Version.Anchor = AnchorStyles.None;
             Version.BackColor = System.Drawing.Color.Transparent;
-            Version.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+            Version.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)0));
             Version.Location = new System.Drawing.Point(175, 97);
             Version.Name = "Version";
             Version.Size = new System.Drawing.Size(241, 20);
@@ -91,7 +80,7 @@ namespace CCcam_SID_Assigner
             // 
             Copyright.Anchor = AnchorStyles.None;
             Copyright.BackColor = System.Drawing.Color.Transparent;
-            Copyright.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+            Copyright.Font = new System.Drawing.Font("Microsoft Sans Serif", 9.0f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)0));
             Copyright.Location = new System.Drawing.Point(175, 128);
             Copyright.Name = "Copyright";
             Copyright.Size = new System.Drawing.Size(241, 40);
@@ -101,7 +90,7 @@ namespace CCcam_SID_Assigner
             // ApplicationTitle
             // 
             ApplicationTitle.AutoSize = true;
-            ApplicationTitle.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+            ApplicationTitle.Font = new System.Drawing.Font("Microsoft Sans Serif", 15.75f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)0));
             ApplicationTitle.Location = new System.Drawing.Point(173, 52);
             ApplicationTitle.Name = "ApplicationTitle";
             ApplicationTitle.Size = new System.Drawing.Size(83, 25);
